@@ -25,6 +25,12 @@ Public Class clsDataCfg
         End Get
     End Property
 
+    Default Public ReadOnly Property Item(ByVal Index As Integer) As clsModule
+        Get
+            Return (Modules(Index))
+        End Get
+    End Property
+
     ''' <summary>
     ''' Re-keys a module after its IP changes. It relies on Order matching the module's 1-based
     ''' position in the collection.

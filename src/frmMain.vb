@@ -37,7 +37,7 @@ Public Class frmMain
 
     Private wisPTCPort As Integer = 8888
     Private wisPTCModel() As Byte = {&H52, &H43, &H33, &H32}
-    Private boardCastIP As New IPAddress(New Byte() {255, 255, 255, 255})
+    Private boardCastIP As System.Net.IPAddress = System.Net.IPAddress.Parse(My.Settings.BroadcastIP)
     ''' <summary>
     ''' There is one client per protocol version, and clientUdpWisPTC points at whichever one is in
     ''' use.
@@ -148,9 +148,9 @@ Public Class frmMain
                 sendData = dataReserv
                 sendDataPtr = 0
             End If
-            clientUdpWisPTC.Send(sendData, sendData.Length, "255.255.255.255", wisPTCPort)
+            clientUdpWisPTC.Send(sendData, sendData.Length, boardCastIP.ToString, wisPTCPort)
 
-            Dim ep As New IPEndPoint(IPAddress.Any, wisPTCPort)
+            Dim ep As New IPEndPoint(System.Net.IPAddress.Any, wisPTCPort)
 
             Dim looper As Integer = 1
             Dim dataRx() As Byte = Nothing
@@ -223,7 +223,7 @@ Public Class frmMain
         Dim ReturnCheckPortOpen As String = ""
         Dim test As Socket = New Socket(Sockets.AddressFamily.InterNetwork, Sockets.SocketType.Stream, Sockets.ProtocolType.Tcp)
         Try
-            Dim newip As IPAddress = Dns.GetHostEntry("localhost").AddressList(0)
+            Dim newip As System.Net.IPAddress = Dns.GetHostEntry("localhost").AddressList(0)
             Dim endpoint As IPEndPoint = New IPEndPoint(newip, Integer.Parse(PortNumber))
             test.Bind(endpoint)
             ReturnCheckPortOpen = "True"
@@ -596,7 +596,7 @@ Public Class frmMain
 
                 ' Protocol 2.0 always broadcasts and names the module by MAC in bytes 5-10, not by
                 ' IP.
-                strEndPoint = "255.255.255.255"
+                strEndPoint = boardCastIP.ToString
                 ' Length is the packet plus the 11-byte prefix, e.g. 5 + 11 = 16 for a Read.
                 ReDim sendData(packet.Length - 0 + sendDataPtr - 1)
 
@@ -620,7 +620,7 @@ Public Class frmMain
 
             clientUdpWisPTC.Send(sendData, sendData.Length, strEndPoint, wisPTCPort)
 
-            Dim local As New IPEndPoint(New IPAddress(GetBytesIP(IP)), 8888)
+            Dim local As New IPEndPoint(New System.Net.IPAddress(GetBytesIP(IP)), 8888)
 
             Dim readPacket() As Byte = Nothing
 
