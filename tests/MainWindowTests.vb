@@ -1,0 +1,37 @@
+''' <summary>
+''' The main window as the program starts it: its title, the About box and the exit question.
+''' </summary>
+Public Class MainWindowTests
+    <Fact>
+    Public Sub MainWindowOpensWithItsTitleAndEmptyDetails()
+        UI.Run(Sub()
+                   Main.Show()
+                   Assert.Equal("RC32 Utility", Main.Text)
+                   Assert.Equal("...", Main.lblIP.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AboutOpensTheAboutBoxWithTheWebLink()
+        UI.Run(Sub()
+                   Dim link As String = Nothing
+                   Dim seen = Answering(Sub() Main.tsmiAbout.PerformClick(),
+                                        Sub(f)
+                                            link = CType(f, frmAbout).llbWeb.Links(0).LinkData.ToString
+                                            f.Close()
+                                        End Sub)
+                   Assert.Equal({"About RC32 Utility: "}, seen)
+                   Assert.Equal("www.mkr.example", link)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ExitAsksFirstAndNoKeepsTheWindow()
+        UI.Run(Sub()
+                   Main.Show()
+                   Dim seen = Answering(Sub() Main.tsmiExit.PerformClick(), Press("No"))
+                   Assert.Equal({"Close Program - RC32 Utility: Do you want to exit?"}, seen)
+                   Assert.True(Main.Visible)
+               End Sub)
+    End Sub
+End Class
