@@ -11,8 +11,7 @@ trap 'kill $! 2>/dev/null' EXIT
 sleep 1
 if [ "${1:-}" = test ]; then
   dotnet build -nologo -v q tests
-  runner=$(dotnet nuget locals global-packages --list | sed 's/^global-packages: //')xunit.runner.console/2.9.3/tools/net472/xunit.console.exe
-  xvfb-run -a mono "$runner" tests/bin/Debug/net48/RC32.Tests.dll -noshadow -parallel none
+  xvfb-run -a mono tests/bin/Debug/net48/RC32.Tests.exe
 else
   dotnet build -nologo -v q src
   sed -i 's/255\.255\.255\.255/127.0.0.1/' src/bin/Debug/net48/RC32.exe.config

@@ -5,9 +5,9 @@ Public Class MainWindowTests
     <Fact>
     Public Sub MainWindowOpensWithItsTitleAndEmptyDetails()
         UI.Run(Sub()
-                   Main.Show()
-                   Assert.Equal("RC32 Utility", Main.Text)
-                   Assert.Equal("...", Main.lblIP.Text)
+                   Window.Show()
+                   Assert.Equal("RC32 Utility", Window.Text)
+                   Assert.Equal("...", Window.lblIP.Text)
                End Sub)
     End Sub
 
@@ -15,7 +15,7 @@ Public Class MainWindowTests
     Public Sub AboutOpensTheAboutBoxWithTheWebLink()
         UI.Run(Sub()
                    Dim link As String = Nothing
-                   Dim seen = Answering(Sub() Main.tsmiAbout.PerformClick(),
+                   Dim seen = Answering(Sub() Window.tsmiAbout.PerformClick(),
                                         Sub(f)
                                             link = CType(f, frmAbout).llbWeb.Links(0).LinkData.ToString
                                             f.Close()
@@ -28,10 +28,10 @@ Public Class MainWindowTests
     <Fact>
     Public Sub ExitAsksFirstAndNoKeepsTheWindow()
         UI.Run(Sub()
-                   Main.Show()
-                   Dim seen = Answering(Sub() Main.tsmiExit.PerformClick(), Press("No"))
+                   Window.Show()
+                   Dim seen = Answering(Sub() Window.tsmiExit.PerformClick(), Press("No"))
                    Assert.Equal({"Close Program - RC32 Utility: Do you want to exit?"}, seen)
-                   Assert.True(Main.Visible)
+                   Assert.True(Window.Visible)
                End Sub)
     End Sub
 End Class

@@ -7,7 +7,7 @@ Imports System.Threading
 Public Module UI
     Private host As Form
 
-    Public ReadOnly Property Main() As frmMain
+    Public ReadOnly Property Window() As frmMain
         Get
             Return Global.RC32.My.MyProject.Forms.frmMain
         End Get

@@ -1,0 +1,151 @@
+''' <summary>
+''' The module commands of the main window, run against the module stand-in (127.0.0.2 on protocol 1,
+''' 127.0.0.3 on protocol 2.0) as a user clicks them.
+''' </summary>
+Public Class ModuleTests
+    Const Title As String = " - RC32 Utility: "
+
+    Public Shared Sub Search()
+        Dim seen = Answering(Sub() Window.tsmiSearch.PerformClick(), Press("OK"))
+        Assert.Equal({"Search module" & Title & "Search module finish!"}, seen)
+    End Sub
+
+    Public Shared Sub ClickRow(ByVal row As Integer, ByVal button As MouseButtons)
+        Dim args As New DataGridViewCellMouseEventArgs(0, row, 0, 0, New MouseEventArgs(button, 1, 0, 0, 0))
+        GetType(DataGridView).GetMethod("OnCellMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Window.dgvMdu, {args})
+    End Sub
+
+    ''' <summary>
+    ''' Right-clicks the row, as a user does to reach the module commands, and closes the menu it opens.
+    ''' </summary>
+    Public Shared Sub RightClickRow(ByVal row As Integer)
+        ClickRow(row, MouseButtons.Right)
+        Window.ctmsMdu.Close()
+    End Sub
+
+    Public Shared Function WriteName(ByVal mdu As clsModule, ByVal name As String) As Byte()
+        Return Window.SendCommand(mdu.KeyIP, frmMain.enmPID.Write, 0, 16, GetBytes(name, 16), mdu)
+    End Function
+
+    Private Shared Function Row(ByVal index As Integer) As String
+        Return String.Join(" ", Window.dgvMdu.Rows(index).Cells.Cast(Of DataGridViewCell).Take(3).Select(Function(c) c.Value))
+    End Function
+
+    <Fact>
+    Public Sub SearchListsBothProtocolsWithNameMacAndIP()
+        UI.Run(Sub()
+                   Search()
+                   Assert.Equal(2, Window.dgvMdu.Rows.Count)
+                   Assert.Equal("Module 2 00:0E:C6:00:00:02 127.0.0.2", Row(0))
+                   Assert.Equal("Module 3 00:0E:C6:00:00:03 127.0.0.3", Row(1))
+                   Assert.Equal("2.0", Window.Data(2).ProtocolVersion)
+                   Assert.Equal("127.0.0.2", Window.lblIP.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AddModuleListsAnAnsweringIPAndReportsASilentOne()
+        UI.Run(Sub()
+                   Window.Data.Modules.Clear()
+                   Window.ShowList()
+                   For Each ip As String In {"127.0.0.3", "127.0.0.9"}
+                       Dim seen = Answering(Sub() Window.tsmiAdd.PerformClick(),
+                                            Sub(f)
+                                                CType(f, frmAddMdu).ipdAddMdu.Text = ip
+                                                Press("OK")(f)
+                                            End Sub, Press("OK"))
+                       Assert.Equal("Add Module" & Title & If(ip = "127.0.0.3", "Add Module Successful", "Add Module not Successful"), seen(1))
+                   Next
+                   Assert.Equal("Module 3 00:0E:C6:00:00:03 127.0.0.3", Row(0))
+                   Assert.Equal(1, Window.dgvMdu.Rows.Count)
+                   Assert.Equal("2.0", Window.Data(1).ProtocolVersion)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AddModuleRefusesAMalformedTheBroadcastAndAListedIP()
+        UI.Run(Sub()
+                   Search()
+                   Dim seen = Answering(Sub() Window.tsmiAdd.PerformClick(),
+                                        Sub(f)
+                                            Dim add As frmAddMdu = CType(f, frmAddMdu)
+                                            For Each ip As String In {"127.0.0", "127.0.0.256", "255.255.255.255", "127.0.0.2"}
+                                                add.ipdAddMdu.Text = ip
+                                                add.btnOK.PerformClick()
+                                            Next
+                                            add.btnCancel.PerformClick()
+                                        End Sub, Press("OK"), Press("OK"), Press("OK"), Press("OK"))
+                   Assert.Equal({"Specify IP Search: ",
+                                 "Warning - RC32 Utility: IP incorrect. Please try again.",
+                                 "Warning - RC32 Utility: IP incorrect. Please try again.",
+                                 "Warning - RC32 Utility: IP cann't use '255.255.255.255'. Please insert new IP.",
+                                 "Warning - RC32 Utility: IP (127.0.0.2) is exist. Please insert new IP."}, seen)
+                   Assert.Equal(2, Window.Data.Modules.Count)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ClickingARowShowsThatModuleAndARightClickEnablesItsCommands()
+        UI.Run(Sub()
+                   Search()
+                   ClickRow(1, MouseButtons.Left)
+                   Assert.Equal({"2.0", "Module 3", "00:0E:C6:00:00:03", "127.0.0.3", "Disable", "1000", "RTU Slave", "115200", "RS 485"},
+                                {Window.lblPtcVer.Text, Window.lblName.Text, Window.lblMac.Text, Window.lblIP.Text, Window.lblDhcp.Text,
+                                 Window.lblRTO.Text, Window.lblOpM.Text, Window.lblBaudRate.Text, Window.lblSIf.Text})
+                   RightClickRow(0)
+                   Assert.Equal("127.0.0.2", Window.lblIP.Text)
+                   Assert.True(Window.tsmiCfg.Enabled And Window.tsmiRd.Enabled And Window.tsmiReset.Enabled And Window.tsmiSetDef.Enabled)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ReadModuleShowsAValueChangedInTheModule()
+        UI.Run(Sub()
+                   Search()
+                   Dim mdu As clsModule = Window.Data(1)
+                   Assert.Equal(19, WriteName(mdu, "Renamed")(0))
+                   Try
+                       RightClickRow(0)
+                       Dim seen = Answering(Sub() Window.tsmiRd.PerformClick(), Press("OK"))
+                       Assert.Equal({"Read Module" & Title & "Read Module Successful"}, seen)
+                       Assert.Equal("Renamed 00:0E:C6:00:00:02 127.0.0.2", Row(0))
+                       Assert.Equal("Renamed", Window.lblName.Text)
+                   Finally
+                       WriteName(mdu, "Module 2")
+                   End Try
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ResetModuleWaitsOutTheRebootThenReportsIt()
+        UI.Run(Sub()
+                   Search()
+                   RightClickRow(0)
+                   Dim status As String = Nothing
+                   Dim started As DateTime = DateTime.Now
+                   Dim seen = Answering(Sub() Window.tsmiReset.PerformClick(),
+                                        Sub(f)
+                                            status = Window.ToolStripStatusLabel3.Text
+                                            Press("OK")(f)
+                                        End Sub)
+                   Assert.Equal({"Reset module" & Title & "Reset complete"}, seen)
+                   Assert.Equal("RC32 is Rebootting. Please Wait .", status)
+                   Assert.InRange((DateTime.Now - started).TotalSeconds, 10, 20)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SetDefaultConfigRestoresTheModulesDefaults()
+        UI.Run(Sub()
+                   Search()
+                   RightClickRow(1)
+                   Dim mdu As clsModule = Window.Data(2)
+                   Assert.Equal(19, WriteName(mdu, "Renamed")(0))
+                   Dim seen = Answering(Sub() Window.tsmiSetDef.PerformClick(), Press("OK"), Press("OK"))
+                   Assert.Equal({"Question" & Title & "Are you sure to set default config.",
+                                 "Set default config module" & Title & "Successfully. Set default config module."}, seen)
+                   Assert.True(Window.ReadModule(mdu))
+                   Assert.Equal("Module 3", mdu.Name)
+               End Sub)
+    End Sub
+End Class
