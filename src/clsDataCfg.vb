@@ -70,7 +70,9 @@ Public Class clsDataCfg
                     ' after it puts the module back at Order.
                     m_Modules.Add(mduUpdate, mduUpdate.KeyIP, , CInt(mduPrev.Order))
                 Else
-                    m_Modules.Add(mduUpdate, mduUpdate.KeyIP, CInt(mduNext.Order))
+                    ' The next module now sits at Order, so adding before it puts the module back at
+                    ' Order.
+                    m_Modules.Add(mduUpdate, mduUpdate.KeyIP, CInt(mduUpdate.Order))
                 End If
             End If
 

@@ -176,7 +176,7 @@ Partial Class frmConfig
     Private nudLsp() As System.Windows.Forms.NumericUpDown
     Private cmbPio() As System.Windows.Forms.ComboBox
     Private nudATO() As System.Windows.Forms.NumericUpDown
-    Private m_LanCtrls As Collection
+    Private m_LanCtrls As New Collection
     Private lblMst() As System.Windows.Forms.Label
     Private lblTo() As System.Windows.Forms.Label
     Private lblSlv() As System.Windows.Forms.Label
