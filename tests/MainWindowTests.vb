@@ -1,5 +1,6 @@
 ''' <summary>
-''' The main window as the program starts it: its title, the About box and the exit question.
+''' The main window as the program starts it: its title, the help file, the About box and the exit
+''' question.
 ''' </summary>
 Public Class MainWindowTests
     <Fact>
@@ -22,6 +23,16 @@ Public Class MainWindowTests
                                         End Sub)
                    Assert.Equal({"About RC32 Utility: "}, seen)
                    Assert.Equal("www.mkr.example", link)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ViewHelpLooksForTheHelpFileBesideTheProgram()
+        Assert.True(IO.File.Exists(IO.Path.Combine(frmMain.GetAppPath(), "Help", "RC32 Utility.pdf")))
+        UI.Run(Sub()
+                   ' Mono here has no desktop to hand a PDF to, so the program says it can't open it.
+                   Dim seen = Answering(Sub() Window.tsmiViewHelp.PerformClick())
+                   Assert.Equal({"RC32 Utility - Error: Can't open Help File."}, seen)
                End Sub)
     End Sub
 

@@ -3,10 +3,11 @@ Imports Xunit.Runners
 
 ''' <summary>
 ''' Runs this assembly's tests one at a time in this process, so that the program's settings come from
-''' this process's config (RC32.Tests.exe.config), and ends with "N passed, N failed".
+''' this process's config (RC32.Tests.exe.config), and ends with "N passed, N failed". An argument
+''' names the one test class to run.
 ''' </summary>
 Public Module Runner
-    Public Function Main() As Integer
+    Public Function Main(ByVal args() As String) As Integer
         Dim done As New ManualResetEvent(False)
         Dim passed, failed As Integer
         Using tests As AssemblyRunner = AssemblyRunner.WithoutAppDomain(GetType(Runner).Assembly.Location)
@@ -19,7 +20,7 @@ Public Module Runner
                                      Console.WriteLine("[FAIL] {0}: {1}{2}{3}", info.TestDisplayName, info.ExceptionMessage, vbNewLine, info.ExceptionStackTrace)
                                  End Sub
             tests.OnExecutionComplete = Sub(info) done.Set()
-            tests.Start(parallel:=False)
+            tests.Start(typeName:=args.FirstOrDefault(), parallel:=False)
             done.WaitOne()
             While tests.Status <> AssemblyRunnerStatus.Idle
                 Thread.Sleep(100)

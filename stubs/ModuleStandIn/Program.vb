@@ -4,7 +4,7 @@
 '
 ' Usage: ModuleStandIn.exe IP:protocol [IP:protocol ...]   e.g. 127.0.0.2:1 127.0.0.3:2.0
 ' Broadcasts are heard on 127.0.0.1:8888; each module answers from a socket bound to the IP held in
-' its memory (bytes 16-19), so a written IP takes effect at ResetSystem.
+' its memory (bytes 16-19), so a written IP, like a written MAC, takes effect at ResetSystem.
 Imports System.Net
 Imports System.Net.Sockets
 
@@ -21,12 +21,8 @@ Module Program
         Public Defaults() As Byte
         Public Memory() As Byte
         Public Socket As UdpClient
-
-        Public ReadOnly Property Mac() As Byte()
-            Get
-                Return Memory.Skip(424).Take(6).ToArray()
-            End Get
-        End Property
+        ' The MAC in effect: read from memory (bytes 424-429) at start and at ResetSystem, like the IP.
+        Public Mac() As Byte
     End Class
 
     Dim modules As New List(Of StandInModule)
@@ -37,6 +33,7 @@ Module Program
             Dim parts() As String = arg.Split(":"c)
             Dim m As New StandInModule With {.Protocol = parts(1), .Defaults = DefaultMemory(IPAddress.Parse(parts(0)).GetAddressBytes(), parts(1))}
             m.Memory = CType(m.Defaults.Clone(), Byte())
+            m.Mac = m.Memory.Skip(424).Take(6).ToArray()
             m.Socket = New UdpClient(New IPEndPoint(IPAddress.Parse(parts(0)), Port))
             modules.Add(m)
             Console.WriteLine("module {0} protocol {1}", parts(0), m.Protocol)
@@ -146,9 +143,10 @@ Module Program
     End Function
 
     ''' <summary>
-    ''' After a reset the module answers from the IP now in its memory.
+    ''' After a reset the module answers from the IP and with the MAC now in its memory.
     ''' </summary>
     Sub Rebind(ByVal m As StandInModule)
+        m.Mac = m.Memory.Skip(424).Take(6).ToArray()
         Dim ip As New IPAddress(m.Memory.Skip(16).Take(4).ToArray())
         If ip.Equals(CType(m.Socket.Client.LocalEndPoint, IPEndPoint).Address) Then Return
         Try
