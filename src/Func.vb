@@ -279,8 +279,7 @@ Public Class Func
         Dim StartPos As Integer
         Dim EndPos As Integer
         Dim strOut As String
-        ' The result always begins with a Chr(0) ahead of the decoded text.
-        strOut = Chr(0)
+        strOut = ""
         EndPos = strIn.Length
         For StartPos = 0 To EndPos - 1 Step 2
             tmpVal = Convert.ToUInt16(strIn.Substring(StartPos, 2), 16)
