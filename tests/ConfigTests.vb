@@ -111,7 +111,7 @@ Public Class ConfigTests
                        Assert.Equal(2, memory(32))
                        Assert.Equal({127, 0, 0, 7}, memory.Skip(72).Take(4).Select(Function(b) CInt(b)))
                        Assert.Equal(8080UI, ToUInt32(memory, 76))
-                       Assert.Equal("Written 00:0E:C6:00:00:02 127.0.0.12", String.Join(" ", Window.dgvMdu.Rows(0).Cells.Cast(Of DataGridViewCell).Take(3).Select(Function(c) c.Value)))
+                       Assert.Equal("Written 00:0E:C6:00:00:02 127.0.0.12", ModuleTests.Row(0))
                        Assert.Same(mdu, Window.Data(1))
 
                        ModuleTests.RightClickRow(0)

@@ -27,7 +27,7 @@ Public Class ModuleTests
         Return Window.SendCommand(mdu.KeyIP, frmMain.enmPID.Write, 0, 16, GetBytes(name, 16), mdu)
     End Function
 
-    Private Shared Function Row(ByVal index As Integer) As String
+    Public Shared Function Row(ByVal index As Integer) As String
         Return String.Join(" ", Window.dgvMdu.Rows(index).Cells.Cast(Of DataGridViewCell).Take(3).Select(Function(c) c.Value))
     End Function
 
