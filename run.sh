@@ -7,7 +7,8 @@ cd "$(dirname "$0")"
 export MONO_IOMAP=all
 dotnet build -nologo -v q stubs/ModuleStandIn
 mono stubs/ModuleStandIn/bin/Debug/net48/ModuleStandIn.exe 127.0.0.2:1 127.0.0.3:2.0 &
-trap 'kill $! 2>/dev/null' EXIT
+standin=$!
+trap 'kill $standin 2>/dev/null' EXIT
 sleep 1
 if [ "${1:-}" = test ]; then
   dotnet build -nologo -v q tests
