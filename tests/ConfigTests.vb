@@ -95,6 +95,7 @@ Public Class ConfigTests
         UI.Run(Sub()
                    ModuleTests.Search()
                    Dim mdu As clsModule = Window.Data(1)
+                   Dim readBack As String() = Nothing
                    Try
                        Dim seen = Configure(0, Sub(cfg)
                                                    cfg.txtName.Text = "Written"
@@ -103,8 +104,13 @@ Public Class ConfigTests
                                                    cfg.ipdRIP1.Text = "127.0.0.7"
                                                    cfg.nudRPort1.Value = 8080
                                                    cfg.btnWrite.PerformClick()
-                                               End Sub, Press("OK"), Press("OK"))
-                       Assert.Equal({"Set Config" & Title, "Question" & Title & "Are you sure to write Module.", "Write Module" & Title & "Successfully. Write Module."}, seen)
+                                                   cfg.txtName.Text = ""
+                                                   cfg.btnRead.PerformClick()
+                                                   readBack = {cfg.txtName.Text, cfg.ipdIP.Text, cfg.cmbBaudRate.Text, cfg.ipdRIP1.Text, cfg.nudRPort1.Value.ToString}
+                                               End Sub, Press("OK"), Press("OK"), Press("OK"))
+                       Assert.Equal({"Set Config" & Title, "Question" & Title & "Are you sure to write Module.", "Write Module" & Title & "Successfully. Write Module.",
+                                     "Read Module" & Title & "Read Module Successful"}, seen)
+                       Assert.Equal({"Written", "127.0.0.12", "19200", "127.0.0.7", "8080"}, readBack)
                        Dim memory() As Byte = Block(mdu)
                        Assert.Equal("Written", ToStr(memory, 0, 16))
                        Assert.Equal({127, 0, 0, 12}, memory.Skip(16).Take(4).Select(Function(b) CInt(b)))
