@@ -26,6 +26,7 @@ Public Module Runner
                 Thread.Sleep(100)
             End While
         End Using
+        UI.Quit()
         Console.WriteLine("{0} passed, {1} failed", passed, failed)
         Return If(failed = 0 AndAlso passed > 0, 0, 1)
     End Function

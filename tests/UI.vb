@@ -6,6 +6,7 @@ Imports System.Threading
 ''' </summary>
 Public Module UI
     Private host As Form
+    Private loopThread As Thread
 
     Public ReadOnly Property Window() As frmMain
         Get
@@ -16,19 +17,28 @@ Public Module UI
     Public Sub Run(ByVal body As Action)
         If host Is Nothing Then
             Dim ready As New ManualResetEvent(False)
-            Dim t As New Thread(Sub()
-                                    Dim f As New Form()
-                                    Dim handle As IntPtr = f.Handle
-                                    host = f
-                                    ready.Set()
-                                    Application.Run()
-                                End Sub)
-            t.SetApartmentState(ApartmentState.STA)
-            t.IsBackground = True
-            t.Start()
+            loopThread = New Thread(Sub()
+                                        Dim f As New Form()
+                                        Dim handle As IntPtr = f.Handle
+                                        host = f
+                                        ready.Set()
+                                        Application.Run()
+                                    End Sub)
+            loopThread.SetApartmentState(ApartmentState.STA)
+            loopThread.IsBackground = True
+            loopThread.Start()
             ready.WaitOne()
         End If
         host.Invoke(body)
+    End Sub
+
+    ''' <summary>
+    ''' Ends the Windows Forms thread, which closes its windows there, before the process ends.
+    ''' </summary>
+    Public Sub Quit()
+        If host Is Nothing Then Return
+        host.Invoke(New Action(AddressOf Application.ExitThread))
+        loopThread.Join()
     End Sub
 
     ''' <summary>
