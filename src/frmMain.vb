@@ -100,7 +100,7 @@ Public Class frmMain
                 End If
             Next
             If strNode <> "" Then
-                strNode.Substring(0, strNode.Length - 3)
+                strNode = strNode.Substring(0, strNode.Length - 2)
                 MessageBox.Show("Data incorrect!" & vbNewLine & "Please set module : " & strNode, "Search module - " & ProgramName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
             End If
         Catch ex As Exception
@@ -186,6 +186,11 @@ Public Class frmMain
                 Else
                     Dim dataOut(456) As Byte
                     Array.ConstrainedCopy(dataRx, 5 + sendDataPtr, dataOut, 0, 456)
+                    ' A second answer from a listed IP is reported, and the search goes on.
+                    If Data.Modules.Contains(ep.Address.ToString) Then
+                        MessageBox.Show("Error of IP Conflict", "Error! Sub StartSearcher - " & ProgramName, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        Continue While
+                    End If
                     ' Numbering starts at 1 to match the Data(row + 1) lookups in ShowList and the
                     ' grid click handler.
                     Dim mdu As New clsModule(Data.Modules.Count + 1, ep.Address.ToString)

@@ -1,3 +1,6 @@
+Imports System.Net
+Imports System.Net.Sockets
+
 ''' <summary>
 ''' The module commands of the main window, run against the module stand-in (127.0.0.2 on protocol 1,
 ''' 127.0.0.3 on protocol 2.0) as a user clicks them.
@@ -40,6 +43,19 @@ Public Class ModuleTests
                    Assert.Equal("Module 3 00:0E:C6:00:00:03 127.0.0.3", Row(1))
                    Assert.Equal("2.0", Window.Data(2).ProtocolVersion)
                    Assert.Equal("127.0.0.2", Window.lblIP.Text)
+
+                   ' 127.0.0.2 answers the protocol 2.0 search too, ahead of 127.0.0.3: the conflict is
+                   ' reported and 127.0.0.3 is still listed.
+                   Dim block() As Byte = Window.SendCommand("127.0.0.2", frmMain.enmPID.Read, 0, 456, Nothing, Window.Data(1))
+                   Dim reply() As Byte = New Byte() {&H55, &H52, &H43, &H33, &H32, 0, &HE, &HC6, 0, 0, 2, &H16, 1, 1, 2, &HC9}.Concat(block).ToArray()
+                   Dim searcher As UdpClient = CType(GetType(frmMain).GetField("clientUdpSearchV2", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Window), UdpClient)
+                   Using twin As New UdpClient(New IPEndPoint(System.Net.IPAddress.Parse("127.0.0.2"), 0))
+                       twin.Send(reply, reply.Length, New IPEndPoint(System.Net.IPAddress.Loopback, CType(searcher.Client.LocalEndPoint, IPEndPoint).Port))
+                   End Using
+                   Dim seen = Answering(Sub() Window.tsmiSearch.PerformClick(), Press("OK"), Press("OK"))
+                   Assert.Equal({"Error! Sub StartSearcher - RC32 Utility: Error of IP Conflict", "Search module" & Title & "Search module finish!"}, seen)
+                   Assert.Equal(2, Window.dgvMdu.Rows.Count)
+                   Assert.Equal("Module 3 00:0E:C6:00:00:03 127.0.0.3", Row(1))
                End Sub)
     End Sub
 
