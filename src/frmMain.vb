@@ -728,7 +728,8 @@ Public Class frmMain
     End Sub
 
     Private Sub dgvMdu_MouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles dgvMdu.MouseClick
-        If (e.Button = MouseButtons.Right) Then
+        ' A click on a row is left to dgvMdu_CellMouseClick.
+        If (e.Button = MouseButtons.Right) AndAlso dgvMdu.HitTest(e.X, e.Y).RowIndex = -1 Then
             tsmiCfg.Enabled = False
             tsmiRd.Enabled = False
             tsmiReset.Enabled = False

@@ -19,11 +19,21 @@ Public Class ModuleTests
     End Sub
 
     ''' <summary>
-    ''' Right-clicks the row, as a user does to reach the module commands, and closes the menu it opens.
+    ''' The grid's own MouseClick, which it raises after a cell's click.
+    ''' </summary>
+    Public Shared Sub RightClickGrid(ByVal x As Integer, ByVal y As Integer)
+        GetType(frmMain).GetMethod("dgvMdu_MouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Window, {Window.dgvMdu, New MouseEventArgs(MouseButtons.Right, 1, x, y, 0)})
+        Window.ctmsMdu.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Right-clicks the row, as a user does to reach the module commands: the cell's click, then the
+    ''' grid's at the same place. Closes the menu it opens.
     ''' </summary>
     Public Shared Sub RightClickRow(ByVal row As Integer)
         ClickRow(row, MouseButtons.Right)
-        Window.ctmsMdu.Close()
+        Dim cell As Drawing.Rectangle = Window.dgvMdu.GetCellDisplayRectangle(0, row, False)
+        RightClickGrid(cell.X + 1, cell.Y + 1)
     End Sub
 
     Public Shared Function WriteName(ByVal mdu As clsModule, ByVal name As String) As Byte()
@@ -111,6 +121,9 @@ Public Class ModuleTests
                    RightClickRow(0)
                    Assert.Equal("127.0.0.2", Window.lblIP.Text)
                    Assert.True(Window.tsmiCfg.Enabled And Window.tsmiRd.Enabled And Window.tsmiReset.Enabled And Window.tsmiSetDef.Enabled)
+                   ' A right-click below the rows offers the list commands alone.
+                   RightClickGrid(5, Window.dgvMdu.Height - 5)
+                   Assert.False(Window.tsmiCfg.Enabled Or Window.tsmiRd.Enabled Or Window.tsmiReset.Enabled Or Window.tsmiSetDef.Enabled)
                End Sub)
     End Sub
 
