@@ -57,6 +57,12 @@ Public Class clsDataCfg
                 mduPrev = Modules(mduUpdate.Order - 1)
             End If
 
+            ' A new IP that another module holds would make Add fail after the removal, so the
+            ' module keeps its old key.
+            If m_Modules.Contains(mduUpdate.IPAddress) Then
+                Return (False)
+            End If
+
             ' Cap nhat Key moi (Loai bo key cu va them key moi)
             m_Modules.Remove(mduUpdate.KeyIP)
             mduUpdate.KeyIP = mduUpdate.IPAddress
@@ -78,8 +84,6 @@ Public Class clsDataCfg
 
             Return (True)
         Catch ex As Exception
-            ' A duplicate new IP makes Add fail. If that happens after the removal, the module is
-            ' left out of the collection.
             MessageBox.Show(ex.Message)
             Return (False)
         End Try

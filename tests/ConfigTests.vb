@@ -251,14 +251,19 @@ Public Class ConfigTests
                End Sub)
     End Sub
 
+    Private Shared Function ThreeModules() As clsDataCfg
+        Dim data As New clsDataCfg
+        For order As Integer = 1 To 3
+            Dim mdu As New clsModule(CByte(order), "10.0.0." & order) With {.IPAddress = "10.0.0." & order}
+            data.Modules.Add(mdu, mdu.KeyIP)
+        Next
+        Return data
+    End Function
+
     <Fact>
-    Public Sub UpdateMduKeyIPKeepsTheFirstMiddleAndLastModuleInPlace()
+    Public Sub UpdateMduKeyIPKeepsEachModuleInPlaceAndRefusesAnIPThatIsTaken()
         For Each changed As Integer In {1, 2, 3}
-            Dim data As New clsDataCfg
-            For order As Integer = 1 To 3
-                Dim mdu As New clsModule(CByte(order), "10.0.0." & order) With {.IPAddress = "10.0.0." & order}
-                data.Modules.Add(mdu, mdu.KeyIP)
-            Next
+            Dim data As clsDataCfg = ThreeModules()
             data(changed).IPAddress = "10.0.1.9"
             Assert.True(data.UpdateMduKeyIP(data(changed)))
             Dim expected = Enumerable.Range(1, 3).Select(Function(o) If(o = changed, "10.0.1.9", "10.0.0." & o))
@@ -266,5 +271,14 @@ Public Class ConfigTests
             Assert.Equal({1, 2, 3}, data.Modules.Cast(Of clsModule).Select(Function(m) CInt(m.Order)))
             Assert.Same(data.Modules("10.0.1.9"), data(changed))
         Next
+
+        UI.Run(Sub()
+                   Dim data As clsDataCfg = ThreeModules()
+                   data(1).IPAddress = "10.0.0.2"
+                   Dim updated As Boolean = True
+                   Answering(Sub() updated = data.UpdateMduKeyIP(data(1)))
+                   Assert.False(updated)
+                   Assert.Equal({"10.0.0.1", "10.0.0.2", "10.0.0.3"}, data.Modules.Cast(Of clsModule).Select(Function(m) m.KeyIP))
+               End Sub)
     End Sub
 End Class
