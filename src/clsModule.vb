@@ -305,8 +305,8 @@ Public Class clsModule
             Dim intValue As Integer
 
             For Each cTempVal In arrTemp
-                If IsNumeric(cTempVal) Then
-                    intValue = Integer.Parse(cTempVal)
+                ' Each part is hex, as the getter writes it.
+                If Integer.TryParse(cTempVal, Globalization.NumberStyles.HexNumber, Nothing, intValue) Then
                     If intValue >= 0 And intValue <= 255 Then
                         m_MacAddress(Index) = CByte(intValue)
                     End If

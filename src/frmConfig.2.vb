@@ -289,11 +289,8 @@ Partial Public Class frmConfig
                 ipbMacWrit(i) = HexToInt(txtMac(i).Text)
             Next
 
-            ' Keep the old address before the copy below overwrites the module's bytes; every
-            ' command in this sequence is sent with it.
+            ' Every command in this sequence is sent with the old address.
             Dim ctpOldMacAdd As String = mduSelected.MacAddress
-            ' From here the module's bytes hold the new address, whatever the device replies.
-            Array.ConstrainedCopy(ipbMacWrit, 0, mduSelected.MacAddressBytArr, 0, 6)
 
             ' Send write command
             Dim bytWrResponse() As Byte
@@ -330,7 +327,9 @@ Partial Public Class frmConfig
                     End If
 
                     If bytResetRes(0) = 19 Then 'Reset module successfully
-                        ' Unlike btnWrite_Click, no key IP update follows a successful reset.
+                        ' The device takes the new address at this reset, so the module's bytes
+                        ' change only now. Unlike btnWrite_Click, no key IP update follows.
+                        Array.ConstrainedCopy(ipbMacWrit, 0, mduSelected.MacAddressBytArr, 0, 6)
                         frmMain.ToolStripStatusLabel3.Text = clsDataCfg.Model & " is Rebootting. Please Wait ."
                         frmMain.Delay(10000, True)
                         MessageBox.Show("Successfully. Write Module.", _

@@ -39,6 +39,9 @@ Public Class BlockTests
         With mdu
             Assert.Equal({"2.0", "Line A", "10.1.2.3", "10.1.2.254", "255.255.255.0", "Enable", "00:11:22:33:44:55", "RC32", "V2.1"},
                          {.ProtocolVersion, .Name, .IPAddress, .DefaultGateway, .Netmask, .EnableDHCP.ToString, .MacAddress, .ModuleName, .ModuleVer})
+            ' The MAC text the getter shows sets the same bytes back.
+            .MacAddress = .MacAddress
+            Assert.Equal("00:11:22:33:44:55", .MacAddress)
             Assert.Equal({"_19200", "_7_Bits", "Even", "_2_Bits", "Hardware", "RS_422"},
                          {.PortCfg.BaudRate.ToString, .PortCfg.DataBit.ToString, .PortCfg.Parity.ToString, .PortCfg.StopBit.ToString, .PortCfg.Flow.ToString, .PortCfg.TypCon.ToString})
             Assert.Equal(3000, .ResponseTmOut)

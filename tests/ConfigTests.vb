@@ -182,8 +182,22 @@ Public Class ConfigTests
                            Assert.Equal({"Set Config" & Title, "Question" & Title & "Are you sure to write MacAddress.", "Write Module" & Title & "Successfully. Write Module."}, seen)
                            ModuleTests.Search()
                            Assert.Equal("00:0E:C6:00:00:33", Window.Data(2).MacAddress)
+
+                           ' A listed module that no longer answers keeps the MAC it had.
+                           Dim gone As New clsModule(1, "127.0.0.9")
+                           Assert.True(Window.FillDataCfg(gone, Block(Window.Data(1))))
+                           Window.Data.Modules.Clear()
+                           Window.Data.Modules.Add(gone, gone.KeyIP)
+                           Window.ShowList()
+                           seen = Configure(0, Sub(cfg)
+                                                   cfg.tbcCfg.SelectedTab = cfg.tbpAbout
+                                                   cfg.txtMac6.Text = "44"
+                                                   cfg.btnWrMac.PerformClick()
+                                               End Sub, Press("OK"), Press("OK"))
+                           Assert.Equal("Write module" & Title & "Module cann't write data. Module isn't response.", seen(2))
+                           Assert.Equal("00:0E:C6:00:00:02", gone.MacAddress)
                        Finally
-                           RestoreDefaults(Window.Data(2))
+                           RestoreDefaults(mdu)
                        End Try
                    End Sub)
         Finally
