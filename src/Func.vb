@@ -176,8 +176,8 @@ Public Class Func
         Dim res(nums.Length - 1) As Byte
         Dim i As Integer = 0
         For Each s As String In nums
-            If IsNumeric(s) Then
-                Dim num As Integer = Integer.Parse(s)
+            Dim num As Integer
+            If Integer.TryParse(s, num) Then
                 If (num >= 0 And num <= 255) Then
                     res(i) = CByte(num)
                 Else

@@ -11,7 +11,7 @@ Public Class clsLanPort
     Private m_AliveTMout As UInt16 = Nothing
     Private m_RemoteIP As Byte() = {0, 0, 0, 0}
     Private m_RemotePort As UInt32 = Nothing
-    Protected strErrTitle As String = "Error!  Obj " & ToString() & "(" & BaseName & ") - " & frmMain.ProgramName
+    Protected strErrTitle As String
     Private m_Piority As enmPiority
     Private m_StartSlaveID As Byte = 1
     Private m_StopSlaveID As Byte = 1
@@ -63,6 +63,7 @@ Public Class clsLanPort
     Public Sub New(ByVal Order As Byte)
         m_Order = Order
         m_BaseName = "LanPort" & m_Order.ToString
+        strErrTitle = "Error!  Obj " & ToString() & "(" & BaseName & ") - " & frmMain.ProgramName
     End Sub
 
     Public Property Piority() As enmPiority
@@ -130,8 +131,7 @@ Public Class clsLanPort
 
             intPos = 0
             For Each stringValue In stringArr
-                If IsNumeric(stringValue) Then
-                    intVal = Integer.Parse(stringValue)
+                If Integer.TryParse(stringValue, intVal) Then
                     ' A part outside 0 to 255 leaves its byte unchanged, with no message.
                     If (intVal >= 0 And intVal <= 255) Then
                         m_RemoteIP(intPos) = CByte(intVal)

@@ -51,7 +51,7 @@ Public Class clsModule
         Dim LanPortOrder As Byte
         Dim pts As clsLanPort
 
-        strErrTitle = "Error!  Obj " & Me.ToString & "(" & Me.KeyIP & ") - " & frmMain.ProgramName
+        strErrTitle = "Error!  Obj " & Me.ToString & "(" & KeyIP & ") - " & frmMain.ProgramName
         isReadFinish = False
         Me.m_Order = Order
         Me.m_KeyIP = KeyIP
@@ -238,7 +238,7 @@ Public Class clsModule
                 m_IPAddress(3).ToString
         End Get
         Set(ByVal Value As String)
-            ' An empty string splits into one empty part, which fails IsNumeric and shows the
+            ' An empty string splits into one empty part, which is no integer and shows the
             ' message. Fewer than four parts update only the leading bytes.
             Dim arrTemp() As String = Value.Split(CChar("."))
             If arrTemp.Length > 4 Then
@@ -251,8 +251,7 @@ Public Class clsModule
             Dim intValue As Integer
 
             For Each cTempVal In arrTemp
-                If IsNumeric(cTempVal) Then
-                    intValue = Integer.Parse(cTempVal)
+                If Integer.TryParse(cTempVal, intValue) Then
                     ' An octet outside 0 to 255 is skipped and that byte keeps its old value.
                     ' Index still advances, so the later octets land in their own positions.
                     If intValue >= 0 And intValue <= 255 Then
@@ -442,8 +441,7 @@ Public Class clsModule
             Dim intValue As Integer
 
             For Each cTempVal In arrTemp
-                If IsNumeric(cTempVal) Then
-                    intValue = Integer.Parse(cTempVal)
+                If Integer.TryParse(cTempVal, intValue) Then
                     If intValue >= 0 And intValue <= 255 Then
                         m_DefaultGateway(Index) = CByte(intValue)
                     End If
@@ -490,8 +488,7 @@ Public Class clsModule
             Dim intValue As Integer
 
             For Each cTempVal In arrTemp
-                If IsNumeric(cTempVal) Then
-                    intValue = Integer.Parse(cTempVal)
+                If Integer.TryParse(cTempVal, intValue) Then
                     If intValue >= 0 And intValue <= 255 Then
                         m_Netmask(Index) = CByte(intValue)
                     End If
