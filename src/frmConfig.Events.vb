@@ -1,4 +1,3 @@
-Imports IPAddress.IPAddress
 Partial Public Class frmConfig
     Inherits System.Windows.Forms.Form
 
