@@ -133,7 +133,7 @@ Partial Public Class frmConfig
             Dim ctpDat() As Byte
             ctpDat = DataWrite()
 
-            ' Every reply starts with a status byte: 19 goes on to the next step, 20 reports the
+            ' Every reply starts with a status byte: Ack goes on to the next step, No_Ack reports the
             ' failure, and any other value ends the sequence with no message.
             ctpDat = frmMain.SendCommand(mduSelected.KeyIP, frmMain.enmPID.Write, 0, CType(ctpDat.Length, UInt16), ctpDat, mduSelected, "")
             If ctpDat Is Nothing Then
@@ -142,9 +142,9 @@ Partial Public Class frmConfig
                 frmMain.ShowTssl("Module isn't response.")
                 Exit Sub
             End If
-            If ctpDat(0) = 19 Then
+            If ctpDat(0) = frmMain.enmPID.Ack Then
                 ' This goes to offset 418, outside the 412-byte block, and is sent only after the
-                ' block write returns 19.
+                ' block write returns Ack.
                 ctpDat = GetBytes(CType(2, UInt16)) 'Set UserType
                 ctpDat = frmMain.SendCommand(mduSelected.KeyIP, frmMain.enmPID.Write, 418, _
                                              CType(ctpDat.Length, UInt16), ctpDat, mduSelected, "")
@@ -154,7 +154,7 @@ Partial Public Class frmConfig
                     frmMain.ShowTssl("Module isn't response.")
                     Exit Sub
                 End If
-                If ctpDat(0) = 19 Then
+                If ctpDat(0) = frmMain.enmPID.Ack Then
                     ctpDat = frmMain.SendCommand(mduSelected.KeyIP, frmMain.enmPID.SaveConfig, 0, 0, Nothing, mduSelected, "")
                     If ctpDat Is Nothing Then
                         MessageBox.Show("Module cann't save. Module isn't response.", _
@@ -163,7 +163,7 @@ Partial Public Class frmConfig
                         Exit Sub
                     End If
 
-                    If ctpDat(0) = 19 Then
+                    If ctpDat(0) = frmMain.enmPID.Ack Then
                         ' Reset module
                         frmMain.Delay(2000, True)
 
@@ -176,8 +176,8 @@ Partial Public Class frmConfig
                             Exit Sub
                         End If
 
-                        If bytResetRes(0) = 19 Then 'Reset module successfully
-                            ' The stored key IP is updated only after the reset returns 19; every
+                        If bytResetRes(0) = frmMain.enmPID.Ack Then 'Reset module successfully
+                            ' The stored key IP is updated only after the reset returns Ack; every
                             ' command before it still addresses the old KeyIP.
                             If frmMain.Data.UpdateMduKeyIP(mduSelected) = True Then
                                 frmMain.ToolStripStatusLabel3.Text = clsDataCfg.Model & " is Rebootting. Please Wait ."
@@ -190,20 +190,20 @@ Partial Public Class frmConfig
                                 MessageBox.Show("Cannot Update KeyIP Module", _
                                                 "Write Module - " & frmMain.ProgramName, MessageBoxButtons.OK, MessageBoxIcon.Error)
                             End If
-                        ElseIf bytResetRes(0) = 20 Then
+                        ElseIf bytResetRes(0) = frmMain.enmPID.No_Ack Then
                             MessageBox.Show("Module cann't reset.", _
                                             "Write module - " & frmMain.ProgramName, MessageBoxButtons.OK, MessageBoxIcon.Information)
                         End If
 
-                    ElseIf ctpDat(0) = 20 Then
+                    ElseIf ctpDat(0) = frmMain.enmPID.No_Ack Then
                         MessageBox.Show("Module cann't save.", _
                                         "Write module - " & frmMain.ProgramName, MessageBoxButtons.OK, MessageBoxIcon.Information)
                     End If
-                ElseIf ctpDat(0) = 20 Then
+                ElseIf ctpDat(0) = frmMain.enmPID.No_Ack Then
                     MessageBox.Show("Can not set User Type", _
                                     "Write module - " & frmMain.ProgramName, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 End If
-            ElseIf ctpDat(0) = 20 Then
+            ElseIf ctpDat(0) = frmMain.enmPID.No_Ack Then
                 MessageBox.Show("Write isn't complete", _
                                 "Write module - " & frmMain.ProgramName, MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
@@ -303,7 +303,7 @@ Partial Public Class frmConfig
                                 "Write module - " & frmMain.ProgramName, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 frmMain.ShowTssl("Module isn't response.")
 
-            ElseIf bytWrResponse(0) = 19 Then
+            ElseIf bytWrResponse(0) = frmMain.enmPID.Ack Then
                 bytWrResponse = frmMain.SendCommand(mduSelected.KeyIP, frmMain.enmPID.SaveConfig, 0, 0, Nothing, mduSelected, ctpOldMacAdd)
                 If bytWrResponse Is Nothing Then
                     MessageBox.Show("Module cann't save. Module isn't response.", _
@@ -312,7 +312,7 @@ Partial Public Class frmConfig
                     Exit Sub
                 End If
 
-                If bytWrResponse(0) = 19 Then
+                If bytWrResponse(0) = frmMain.enmPID.Ack Then
                     ' Reset module
                     frmMain.Delay(2000, True)
 
@@ -325,7 +325,7 @@ Partial Public Class frmConfig
                         Exit Sub
                     End If
 
-                    If bytResetRes(0) = 19 Then 'Reset module successfully
+                    If bytResetRes(0) = frmMain.enmPID.Ack Then 'Reset module successfully
                         ' The device takes the new address at this reset, so the module's bytes
                         ' change only now. Unlike btnWrite_Click, no key IP update follows.
                         Array.ConstrainedCopy(ipbMacWrit, 0, mduSelected.MacAddressBytArr, 0, 6)
@@ -334,16 +334,16 @@ Partial Public Class frmConfig
                         MessageBox.Show("Successfully. Write Module.", _
                                         "Write Module - " & frmMain.ProgramName, MessageBoxButtons.OK, MessageBoxIcon.Information)
                         frmMain.ShowTssl("Successfully. Write Module.")
-                    ElseIf bytResetRes(0) = 20 Then
+                    ElseIf bytResetRes(0) = frmMain.enmPID.No_Ack Then
                         MessageBox.Show("Module cann't reset.", _
                                         "Write module - " & frmMain.ProgramName, MessageBoxButtons.OK, MessageBoxIcon.Information)
                     End If
 
-                ElseIf bytWrResponse(0) = 20 Then
+                ElseIf bytWrResponse(0) = frmMain.enmPID.No_Ack Then
                     MessageBox.Show("Module cann't save.", _
                                     "Write module - " & frmMain.ProgramName, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 End If
-            ElseIf bytWrResponse(0) = 20 Then
+            ElseIf bytWrResponse(0) = frmMain.enmPID.No_Ack Then
                 MessageBox.Show("Write isn't complete", _
                                 "Write module - " & frmMain.ProgramName, MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If

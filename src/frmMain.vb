@@ -129,7 +129,7 @@ Public Class frmMain
                 Dim dataReserv(4) As Byte
                 ' These five bytes form the Read request for the whole block: PID Read, then 0+257
                 ' and 456+257, each written high byte first.
-                dataReserv(0) = &H11
+                dataReserv(0) = enmPID.Read
                 dataReserv(1) = &H1
                 dataReserv(2) = &H1
                 dataReserv(3) = &H2
@@ -140,7 +140,7 @@ Public Class frmMain
                 ' Protocol 1 sends the bare request with no prefix, so reply offsets start at 0.
                 clientUdpWisPTC = clientUdpSearchV1
                 Dim dataReserv(4) As Byte
-                dataReserv(0) = &H11
+                dataReserv(0) = enmPID.Read
                 dataReserv(1) = &H1
                 dataReserv(2) = &H1
                 dataReserv(3) = &H2
@@ -177,7 +177,7 @@ Public Class frmMain
                 ' protocol 2.0 the 11-byte prefix comes first, which gives 472.
                 If dataRx.Length <> 461 + sendDataPtr Then
                     Console.WriteLine("Receive >> PacketLength incorrect!")
-                ElseIf dataRx(0 + sendDataPtr) <> &H16 Then
+                ElseIf dataRx(0 + sendDataPtr) <> enmPID.Response Then
                     Console.WriteLine("Receive >> Packet Indentifier isn't Response.")
                 ElseIf ToUInt16(dataRx, 1 + sendDataPtr) <> &H101 Then
                     Console.WriteLine("Receive >> StartAddress incorrect!")
@@ -603,7 +603,7 @@ Public Class frmMain
                 ' IP.
                 strEndPoint = boardCastIP.ToString
                 ' Length is the packet plus the 11-byte prefix, e.g. 5 + 11 = 16 for a Read.
-                ReDim sendData(packet.Length - 0 + sendDataPtr - 1)
+                ReDim sendData(packet.Length + sendDataPtr - 1)
 
                 'Set IV code is "U"
                 sendData(0) = &H55
@@ -625,7 +625,7 @@ Public Class frmMain
 
             clientUdpWisPTC.Send(sendData, sendData.Length, strEndPoint, wisPTCPort)
 
-            Dim local As New IPEndPoint(New System.Net.IPAddress(GetBytesIP(IP)), 8888)
+            Dim local As New IPEndPoint(New System.Net.IPAddress(GetBytesIP(IP)), wisPTCPort)
 
             Dim readPacket() As Byte = Nothing
 
